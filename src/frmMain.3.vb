@@ -34,7 +34,8 @@ Partial Public Class frmMain
             ligneTab(6) = reader(6).ToString()
             ligneTab(7) = reader(7).ToString()
             ligneTab(8) = reader(8).ToString()
-            dgvListeLoca.Rows.Add(ligneTab)
+            ' Insert fills the cells before the new row raises SelectionChanged; Mono's Add fills them after.
+            dgvListeLoca.Rows.Insert(dgvListeLoca.Rows.Count, ligneTab)
         End While
 
         'Sélectionner la première ligne
@@ -313,7 +314,8 @@ Partial Public Class frmMain
             ligneTab(4) = reader(4).ToString()
             ligneTab(5) = reader(5).ToString()
             ligneTab(6) = reader(6).ToString()
-            dgvListeClient.Rows.Add(ligneTab)
+            ' Insert fills the cells before the new row raises SelectionChanged; Mono's Add fills them after.
+            dgvListeClient.Rows.Insert(dgvListeClient.Rows.Count, ligneTab)
         End While
 
         'Sélectionner la première ligne
@@ -580,7 +582,8 @@ Partial Public Class frmMain
             ligneTab(1) = reader(1)
             ligneTab(2) = reader(2)
             ligneTab(3) = reader(3)
-            dgvListeMateriel.Rows.Add(ligneTab)
+            ' Insert fills the cells before the new row raises SelectionChanged; Mono's Add fills them after.
+            dgvListeMateriel.Rows.Insert(dgvListeMateriel.Rows.Count, ligneTab)
         End While
 
         'Sélectionner la première ligne
