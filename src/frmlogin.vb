@@ -34,6 +34,8 @@ Public Class frmlogin
 
     Private Sub btn_annuler_Click(sender As Object, e As EventArgs) Handles btn_annuler.Click
         Me.Close()
+        ' Mono ignores Close on a disabled form: enable the main window so that it closes.
+        frmMain.Enabled = True
         frmMain.Close()
     End Sub
 
