@@ -393,6 +393,9 @@ Public Class frm_nouvelleLocation
         listItem(3) = dgvMatLouer.CurrentRow.Cells(3).Value
         listItem(4) = dgvMatLouer.CurrentRow.Cells(4).Value
 
+        ' Insert fills the cells before the row joins its list, where Mono's Add refuses the group
+        ' number that the list has no column for; the loops go over a copy of the rows, since Mono
+        ' stops an enumeration of a list that changes.
         ' The type in column 1 decides which list gets the item back. Removing half of a set also
         ' removes its partner, found by the same group number in column 4, and puts it back in its
         ' own list.
@@ -400,9 +403,9 @@ Public Class frm_nouvelleLocation
             Case "paddle"
                 dgvPadDispo.Rows.Add(listItem)
             Case "planche"
-                dgvPlancheDispo.Rows.Add(listItem)
+                dgvPlancheDispo.Rows.Insert(dgvPlancheDispo.Rows.Count, listItem)
 
-                For Each row As DataGridViewRow In dgvMatLouer.Rows
+                For Each row As DataGridViewRow In dgvMatLouer.Rows.Cast(Of DataGridViewRow).ToList()
                     If Not row.IsNewRow Then
                         If row.Cells(4).Value = listItem(4) And Not row.Cells(0).Value = listItem(0) Then
                             Dim listColumn(5) As String
@@ -410,16 +413,16 @@ Public Class frm_nouvelleLocation
                                 listColumn(I) = row.Cells(I).Value
                             Next
 
-                            dgvVoileDispo.Rows.Add(listColumn)
+                            dgvVoileDispo.Rows.Insert(dgvVoileDispo.Rows.Count, listColumn)
                             dgvMatLouer.Rows.Remove(row)
                         End If
                     End If
                 Next
 
             Case "voile"
-                dgvVoileDispo.Rows.Add(listItem)
+                dgvVoileDispo.Rows.Insert(dgvVoileDispo.Rows.Count, listItem)
 
-                For Each row As DataGridViewRow In dgvMatLouer.Rows
+                For Each row As DataGridViewRow In dgvMatLouer.Rows.Cast(Of DataGridViewRow).ToList()
                     If Not row.IsNewRow Then
                         If row.Cells(4).Value = listItem(4) And Not row.Cells(0).Value = listItem(0) Then
                             Dim listColumn(5) As String
@@ -428,7 +431,7 @@ Public Class frm_nouvelleLocation
                                 listColumn(I) = row.Cells(I).Value
                             Next
 
-                            dgvPlancheDispo.Rows.Add(listColumn)
+                            dgvPlancheDispo.Rows.Insert(dgvPlancheDispo.Rows.Count, listColumn)
                             dgvMatLouer.Rows.Remove(row)
                         End If
                     End If

@@ -82,6 +82,16 @@ Module Ui
         Next
     End Sub
 
+    ''' <summary>Clicks the row, as a user picks it in the list.</summary>
+    Public Sub Pick(ByVal grid As DataGridView, ByVal row As Integer)
+        grid.CurrentCell = grid.Rows(row).Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+    End Sub
+
+    ''' <summary>The text of one column in the rows that the list shows.</summary>
+    Public Function Column(ByVal grid As DataGridView, ByVal index As Integer) As String()
+        Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Visible).Select(Function(r) CStr(r.Cells(index).Value)).ToArray()
+    End Function
+
     ''' <summary>Starts the main window as the program does and logs in through the login dialog.</summary>
     Public Function Login(Optional ByVal user As String = "admin.bookme", Optional ByVal password As String = "admin") As frmMain
         OnDialog(Sub(f)
