@@ -388,6 +388,7 @@ Partial Public Class frmMain
                     .Visible = .Cells(1).Value.ToString().ToLower.Contains(tbRecherche.Text.ToLower()) Or .Cells(2).Value.ToString().ToLower.Contains(tbRecherche.Text.ToLower())
                 End With
             Next
+            LigneCouranteVisible(dgvListeClient)
         End If
     End Sub
 

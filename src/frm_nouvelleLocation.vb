@@ -270,6 +270,7 @@ Public Class frm_nouvelleLocation
 
         End While
 
+        LigneCouranteVisible(dgvMat)
         'Selectionner le premier visible
         If FirstSelectedVisible(dgvMat) <> -1 Then
             dgvMat.ClearSelection()
@@ -296,8 +297,8 @@ Public Class frm_nouvelleLocation
 
         While dr.Read
             listItem(0) = dr(0)
-            listItem(1) = dr(1)
-            listItem(2) = dr(2)
+            listItem(1) = dr(2)
+            listItem(2) = dr(1)
             dgvClient.Rows.Add(listItem)
         End While
 
@@ -320,6 +321,7 @@ Public Class frm_nouvelleLocation
                         Or .Cells(2).Value.ToString.ToLower.Contains(tbRecherche.Text.ToLower)
                 End With
             Next
+            LigneCouranteVisible(dgvClient)
         End If
     End Sub
 
@@ -347,7 +349,7 @@ Public Class frm_nouvelleLocation
         listItem(3) = dgvPadDispo.CurrentRow.Cells(3).Value
 
         dgvMatLouer.Rows.Add(listItem)
-        dgvPadDispo.Rows.Remove(dgvPadDispo.CurrentRow)
+        SupprimerLigneCourante(dgvPadDispo)
     End Sub
 
     ''' <summary>
@@ -367,7 +369,7 @@ Public Class frm_nouvelleLocation
         listItem(4) = grpPV
 
         dgvMatLouer.Rows.Add(listItem)
-        dgvPlancheDispo.Rows.Remove(dgvPlancheDispo.CurrentRow)
+        SupprimerLigneCourante(dgvPlancheDispo)
 
         dgvVoileDispo.Focus()
         listItem(0) = dgvVoileDispo.CurrentRow.Cells(0).Value
@@ -377,7 +379,7 @@ Public Class frm_nouvelleLocation
         listItem(4) = grpPV
 
         dgvMatLouer.Rows.Add(listItem)
-        dgvVoileDispo.Rows.Remove(dgvVoileDispo.CurrentRow)
+        SupprimerLigneCourante(dgvVoileDispo)
 
     End Sub
 

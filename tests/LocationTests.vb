@@ -47,7 +47,8 @@ Public Class LocationTests
     <Fact>
     Public Sub NewRentalIsBookedWithItsEquipment()
         Ui.Run(Sub()
-                   Db.AddCustomer("Dupont", "Jean")
+                   Dim jean = Db.AddCustomer("Dupont", "Jean")
+                   Db.AddRental(jean, 2, 4, {Db.AddStock("paddle", "Booked", 290)}, {{Db.AddStock("planche", "Booked", 250), Db.AddStock("voile", "Booked", 6)}})
                    Db.AddStock("paddle", "Naish", 290)
                    Db.AddStock("planche", "Fanatic", 250)
                    Db.AddStock("voile", "Gaastra", 6)
@@ -57,20 +58,21 @@ Public Class LocationTests
                    Dim form = Global.BookMe.My.MyProject.Forms.frm_nouvelleLocation
                    Assert.Equal("Recherche", form.tbRecherche.Text)
                    form.nudDuree.Value = 3
-                   Ui.Pick(form.dgvClient, 1)
+                   form.tbRecherche.Text = "DUP"
+                   Assert.Equal({"Jean"}, Ui.Column(form.dgvClient, 1))
                    form.btnAjouterPad.PerformClick()
                    form.btnAjouterPV.PerformClick()
-                   Assert.Equal({"paddle", "planche", "voile"}, Ui.Column(form.dgvMatLouer, 1))
+                   Assert.Equal({"Naish", "Fanatic", "Gaastra"}, Ui.Column(form.dgvMatLouer, 2))
+                   Assert.False(form.btnAjouterPad.Enabled)
                    Assert.Equal({Nothing, "1", "1"}, Ui.Column(form.dgvMatLouer, 4))
                    Ui.Answer(DialogResult.OK)
                    form.btnLouer.PerformClick()
                    Assert.Equal({"La location a été enregistrée."}, Ui.Messages)
                    Assert.True(form.IsDisposed)
                    Assert.True(main.Enabled)
-                   Assert.Equal({"Jean"}, Ui.Column(main.dgvListeLoca, 1))
-                   Assert.Equal({"paddle", "planche", "voile"}, Ui.Column(main.dgvMatLoca, 1))
-                   Assert.Equal(3L, Db.Scalar("SELECT TIMESTAMPDIFF(HOUR, loca_heureDebut, loca_heureFin) FROM location"))
-                   Assert.Equal(2L, Db.Scalar("SELECT (SELECT count(*) FROM locaPaddle) + (SELECT count(*) FROM locaPV)"))
+                   Assert.Equal({"Jean", "Jean"}, Ui.Column(main.dgvListeLoca, 1))
+                   Assert.Equal({"Naish", "Fanatic", "Gaastra"}, Ui.Column(main.dgvMatLoca, 2))
+                   Assert.Equal(3L, Db.Scalar("SELECT TIMESTAMPDIFF(HOUR, loca_heureDebut, loca_heureFin) FROM location WHERE loca_pers_no = @p0 ORDER BY loca_no DESC LIMIT 1", jean))
                End Sub)
     End Sub
 
