@@ -28,6 +28,11 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub frmMain_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' Mono's DataGridView raises SelectionChanged when it is disposed with a selection, and the
+        ' handlers would then read the closed connection: clear the selections while it is open.
+        For Each dgv As DataGridView In {dgvListeLoca, dgvListeClient, dgvListeMateriel}
+            dgv.ClearSelection()
+        Next
         deconnection()
 
     End Sub

@@ -59,7 +59,8 @@ Public Class frm_nouveauClient
     ' on ajoute le client
     Private Sub AjouterClient()
         ' Values follow the view's column order: empty id, name, first name, phone, address, mail,
-        ' then 0. Quotes are doubled so an apostrophe stays inside the literal.
+        ' then 0 for pers_isAdmin and 0 for pers_isArchive. Quotes are doubled so an apostrophe
+        ' stays inside the literal.
         Dim reader As OracleDataReader
         Dim sql As String
         ' Bon le sql est un peu bourrin ici comme on utilise la vue vw_pers on retire à la main l'id qui est en automatique via seq_id_pers
@@ -68,7 +69,7 @@ Public Class frm_nouveauClient
             "','" & tbPrenom.Text.Replace("'", "''") &
             "','" & tbTelephone.Text.Replace("'", "''") &
             "','" & tbAdresse.Text.Replace("'", "''") &
-            "','" & tbMail.Text.Replace("'", "''") & "', 0)"
+            "','" & tbMail.Text.Replace("'", "''") & "', 0, 0)"
 
         ' Execute le sql
         do_sql(sql, reader)

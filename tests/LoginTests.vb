@@ -45,23 +45,24 @@ Public Class LoginTests
     Public Sub WrongNameOrPasswordIsRefused()
         Ui.Run(Sub()
                    Db.AddCustomer("Dupont", "Jean")
-                   Dim refuse = Sub(user As String, password As String)
-                                    Ui.OnDialog(Sub(f)
-                                                    Dim dialog As frmlogin = DirectCast(f, frmlogin)
-                                                    dialog.tb_usr.Text = user
-                                                    dialog.mtb_pwd.Text = password
-                                                    Ui.Answer(DialogResult.OK)
-                                                    dialog.btn_OK.PerformClick()
-                                                    Assert.Equal("", dialog.mtb_pwd.Text)
-                                                    Assert.True(dialog.Visible)
-                                                    Assert.False(dialog.btn_OK.Enabled)
-                                                    dialog.btn_annuler.PerformClick()
-                                                End Sub)
-                                    Global.BookMe.My.MyProject.Forms.frmMain.Show()
-                                End Sub
-                   refuse("admin.bookme", "wrong")
-                   refuse("jean.dupont", "admin")
-                   refuse("nobody", "admin")
+                   Ui.OnDialog(Sub(f)
+                                   Dim dialog As frmlogin = DirectCast(f, frmlogin)
+                                   For Each attempt In {({"admin.bookme", "wrong"}), ({"jean.dupont", "admin"}), ({"nobody", "admin"})}
+                                       dialog.tb_usr.Text = attempt(0)
+                                       dialog.mtb_pwd.Text = attempt(1)
+                                       Ui.Answer(DialogResult.OK)
+                                       dialog.btn_OK.PerformClick()
+                                       Assert.Equal("", dialog.mtb_pwd.Text)
+                                       Assert.False(dialog.btn_OK.Enabled)
+                                   Next
+                                   Assert.True(dialog.Visible)
+                                   dialog.tb_usr.Text = "admin.bookme"
+                                   dialog.mtb_pwd.Text = "admin"
+                                   dialog.btn_OK.PerformClick()
+                               End Sub)
+                   Dim main = Global.BookMe.My.MyProject.Forms.frmMain
+                   main.Show()
+                   Assert.True(main.Enabled)
                    Assert.Equal(Enumerable.Repeat("Nom d'utilisateur ou mot de passe incorrect.", 3), Ui.Messages)
                End Sub)
     End Sub

@@ -21,6 +21,11 @@ Module Ui
     ''' <summary>Resets the database, then runs the test's steps on a fresh STA thread.</summary>
     Public Sub Run(ByVal steps As Action)
         Db.Reset()
+        Again(steps)
+    End Sub
+
+    ''' <summary>Runs the steps on a fresh STA thread, as a new start of the program, on the same data.</summary>
+    Public Sub Again(ByVal steps As Action)
         failure = Nothing
         Dim thread As New Thread(
             Sub()
