@@ -1,11 +1,5 @@
 Public Class ClientTests
 
-    Private Shared Function ClientTab() As frmMain
-        Dim main = Ui.Login()
-        main.TabControl.SelectedTab = main.TabClient
-        Return main
-    End Function
-
     <Fact>
     Public Sub ListSearchAndDetails()
         Ui.Run(Sub()
@@ -15,7 +9,7 @@ Public Class ClientTests
                    Db.AddCustomer("Dupont", "Albert")
                    Db.AddCustomer("Archive", "Ancien", isArchive:=1)
                    Db.AddRental(jean, -5, -4, {Db.AddStock("paddle", "Naish", 290)}, isArchive:=1)
-                   Dim main = ClientTab()
+                   Dim main = Ui.Login(Function(m) m.TabClient)
                    Assert.Equal({"bookme", "Dupont", "Dupont", "Dupuis", "Zeller"}, Ui.Column(main.dgvListeClient, 1))
                    Assert.Equal({"admin", "Albert", "Jean", "Marc", "Anna"}, Ui.Column(main.dgvListeClient, 2))
                    main.tbRecherche.Text = "DUP"
@@ -38,7 +32,7 @@ Public Class ClientTests
     Public Sub NewCustomerIsAddedUnlessItExists()
         Ui.Run(Sub()
                    Db.AddCustomer("Dupont", "Jean")
-                   Dim main = ClientTab()
+                   Dim main = Ui.Login(Function(m) m.TabClient)
                    main.btnNouveauClient.PerformClick()
                    Assert.False(main.Enabled)
                    Dim form = Global.BookMe.My.MyProject.Forms.frm_nouveauClient
@@ -67,7 +61,7 @@ Public Class ClientTests
     <Fact>
     Public Sub NewCustomerFieldChecks()
         Ui.Run(Sub()
-                   Dim main = ClientTab()
+                   Dim main = Ui.Login(Function(m) m.TabClient)
                    main.btnNouveauClient.PerformClick()
                    Dim form = Global.BookMe.My.MyProject.Forms.frm_nouveauClient
                    Dim valid = Function(nom As String, prenom As String, tel As String, adresse As String, mail As String)
@@ -99,7 +93,7 @@ Public Class ClientTests
     Public Sub ModifySavesFieldsAndPassword()
         Ui.Run(Sub()
                    Dim jean = Db.AddCustomer("Dupont", "Jean")
-                   Dim main = ClientTab()
+                   Dim main = Ui.Login(Function(m) m.TabClient)
                    Assert.False(main.btnModifierClient.Enabled)
                    Ui.Pick(main.dgvListeClient, 1)
                    Assert.True(main.btnModifierClient.Enabled)
@@ -131,7 +125,7 @@ Public Class ClientTests
     <Fact>
     Public Sub OnlyAdministratorStaysAdministrator()
         Ui.Run(Sub()
-                   Dim main = ClientTab()
+                   Dim main = Ui.Login(Function(m) m.TabClient)
                    main.cbIsAdmin.Checked = False
                    Assert.True(main.cbIsAdmin.Checked)
                    Db.AddCustomer("Dupont", "Jean", isAdmin:=1)
@@ -146,7 +140,7 @@ Public Class ClientTests
     Public Sub DeleteArchivesCustomersButNotAdministrators()
         Ui.Run(Sub()
                    Db.SetPassword(Db.AddCustomer("Dupont", "Jean"), "secret")
-                   Dim main = ClientTab()
+                   Dim main = Ui.Login(Function(m) m.TabClient)
                    Ui.Answer(DialogResult.Yes)
                    main.btnSupprimerClient.PerformClick()
                    Ui.Pick(main.dgvListeClient, 1)

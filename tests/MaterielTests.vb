@@ -1,11 +1,5 @@
 Public Class MaterielTests
 
-    Private Shared Function MaterielTab() As frmMain
-        Dim main = Ui.Login()
-        main.TabControl.SelectedTab = main.TabMateriel
-        Return main
-    End Function
-
     <Fact>
     Public Sub ListShowsDetailsAndRentedItems()
         Ui.Run(Sub()
@@ -17,7 +11,7 @@ Public Class MaterielTests
                    Db.AddRental(jean, -1, 1, {paddle})
                    Db.AddRental(jean, 1, 2, {}, {{planche, voile}})
                    Db.AddRental(jean, -1, 1, {}, {{planche, voile}}, isArchive:=1)
-                   Dim main = MaterielTab()
+                   Dim main = Ui.Login(Function(m) m.TabMateriel)
                    Assert.Equal({"Naish", "Fanatic", "Gaastra"}, Ui.Column(main.dgvListeMateriel, 2))
                    Dim details = Function(row As Integer)
                                      Ui.Pick(main.dgvListeMateriel, row)
@@ -33,7 +27,7 @@ Public Class MaterielTests
     Public Sub ModifySavesTypeBrandAndSize()
         Ui.Run(Sub()
                    Dim no = Db.AddStock("paddle", "Naish", 290)
-                   Dim main = MaterielTab()
+                   Dim main = Ui.Login(Function(m) m.TabMateriel)
                    Dim valid = Function(marque As String, taille As String)
                                    main.tbMarqueMat.Text = marque
                                    main.tbTailleMat.Text = taille
@@ -62,7 +56,7 @@ Public Class MaterielTests
         Ui.Run(Sub()
                    Db.AddStock("paddle", "Naish", 290)
                    Db.AddStock("voile", "Gaastra", 6)
-                   Dim main = MaterielTab()
+                   Dim main = Ui.Login(Function(m) m.TabMateriel)
                    Ui.Answer(DialogResult.No)
                    main.btnSupprimerMat.PerformClick()
                    Assert.Equal(2, main.dgvListeMateriel.Rows.Count)
@@ -77,7 +71,7 @@ Public Class MaterielTests
     <Fact>
     Public Sub NewItemIsAdded()
         Ui.Run(Sub()
-                   Dim main = MaterielTab()
+                   Dim main = Ui.Login(Function(m) m.TabMateriel)
                    main.btnNouveauMateriel.PerformClick()
                    Assert.False(main.Enabled)
                    Dim form = Global.BookMe.My.MyProject.Forms.frm_nouveauMateriel

@@ -97,6 +97,13 @@ Module Ui
         Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Visible).Select(Function(r) CStr(r.Cells(index).Value)).ToArray()
     End Function
 
+    ''' <summary>Logs in as the administrator and opens a tab.</summary>
+    Public Function Login(ByVal tab As Func(Of frmMain, TabPage)) As frmMain
+        Dim main As frmMain = Login()
+        main.TabControl.SelectedTab = tab(main)
+        Return main
+    End Function
+
     ''' <summary>Starts the main window as the program does and logs in through the login dialog.</summary>
     Public Function Login(Optional ByVal user As String = "admin.bookme", Optional ByVal password As String = "admin") As frmMain
         OnDialog(Sub(f)
