@@ -95,7 +95,9 @@ Public Class LoginTests
     <Fact>
     Public Sub ClosingTheMainWindowClosesTheConnection()
         Ui.Run(Sub()
-                   Dim main = Ui.Login()
+                   Db.AddRental(Db.AddCustomer("Dupont", "Jean"), -1, 1, {Db.AddStock("paddle", "Naish", 290)})
+                   Dim main = Ui.Login(Function(m) m.TabMateriel)
+                   main.TabControl.SelectedTab = main.TabClient
                    main.Close()
                    Assert.True(main.IsDisposed)
                    Dim reader As OracleDataReader = Nothing
