@@ -89,8 +89,8 @@ DELIMITER $$
 -- Oracle's to_date(text, format) for the format elements that the program uses.
 CREATE FUNCTION to_date(t VARCHAR2, f VARCHAR2) RETURN DATE AS
 BEGIN
-    RETURN STR_TO_DATE(t, REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(lower(f),
-        'hh24', '%H'), 'yyyy', '%Y'), 'mi', '%i'), 'mm', '%m'), 'dd', '%d'), 'ss', '%s'));
+    RETURN STR_TO_DATE(t, REPLACE(REPLACE(REPLACE(REPLACE(REPLACE(lower(f),
+        'hh24', '%H'), 'yyyy', '%Y'), 'mi', '%i'), 'mm', '%m'), 'dd', '%d'));
 END;
 $$
 CREATE PACKAGE pkg_location AS
