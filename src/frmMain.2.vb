@@ -249,13 +249,22 @@ Partial Public Class frmMain
 #Region "Gestion Tab about"
 
     Private Sub pbLogoTropTxT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pbLogoTropTxT.Click
-        ' Process.Start with a URL opens it in the default browser. This address and the one in
-        ' lklURLTrop_LinkClicked must be kept the same.
-        Process.Start("http://www.rental-shop.example")
+        ' This address and the one in lklURLTrop_LinkClicked must be kept the same.
+        OuvrirAdresse("http://www.rental-shop.example")
     End Sub
 
     Private Sub lklURLTrop_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lklURLTrop.LinkClicked
-        Process.Start("http://www.rental-shop.example")
+        OuvrirAdresse("http://www.rental-shop.example")
+    End Sub
+
+    Private Sub OuvrirAdresse(ByVal adresse As String)
+        ' Process.Start with a URL opens it in the default browser. Mono from 6.6 on looks for a
+        ' file of that name instead: on Unix the address goes to the desktop's opener, xdg-open.
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            Process.Start("xdg-open", adresse)
+        Else
+            Process.Start(adresse)
+        End If
     End Sub
 
 #End Region

@@ -61,21 +61,37 @@ Public Class ArchiveStatTests
     End Sub
 
     ''' <summary>
-    ''' Mono on this machine hands no address to a browser: its Process.Start refuses the URL, so
-    ''' what shows that a click goes to Process.Start is the refusal that it raises.
+    ''' Under Mono the address goes to xdg-open, which hands it to the program named by BROWSER:
+    ''' here a script that writes its argument to a file.
     ''' </summary>
     <Fact>
     Public Sub AboutLogoAndLinkOpenTheShopAddress()
-        Ui.Run(Sub()
-                   Dim main = Ui.Login()
-                   main.TabControl.SelectedTab = main.TabAbout
-                   Dim click = Sub(control As Control, handler As String, args As EventArgs)
-                                   Dim ex = Record.Exception(Sub() control.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {args}))
-                                   Assert.Contains("System.Diagnostics.Process.Start", ex.InnerException.StackTrace)
-                               End Sub
-                   click(main.pbLogoTropTxT, "OnClick", EventArgs.Empty)
-                   click(main.lklURLTrop, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(main.lklURLTrop.Links(0)))
-               End Sub)
+        Dim dir = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
+        Dim opened = IO.Path.Combine(dir, "opened")
+        Dim browser = IO.Path.Combine(dir, "browser")
+        IO.File.WriteAllText(browser, "#!/bin/sh" & vbLf & "echo ""$1"" >> '" & opened & "'" & vbLf)
+        Process.Start("chmod", "+x " & browser).WaitForExit()
+        Environment.SetEnvironmentVariable("BROWSER", browser)
+        Try
+            Ui.Run(Sub()
+                       Dim main = Ui.Login()
+                       main.TabControl.SelectedTab = main.TabAbout
+                       Dim click = Sub(control As Control, handler As String, args As EventArgs)
+                                       control.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {args})
+                                   End Sub
+                       click(main.pbLogoTropTxT, "OnClick", EventArgs.Empty)
+                       click(main.lklURLTrop, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(main.lklURLTrop.Links(0)))
+                       Dim waited = Stopwatch.StartNew()
+                       While (Not IO.File.Exists(opened) OrElse IO.File.ReadAllLines(opened).Length < 2) AndAlso waited.Elapsed.TotalSeconds < 10
+                           Threading.Thread.Sleep(100)
+                       End While
+                       Assert.Equal({"http://www.rental-shop.example", "http://www.rental-shop.example"}, IO.File.ReadAllLines(opened))
+                       Assert.True(main.Visible)
+                   End Sub)
+        Finally
+            Environment.SetEnvironmentVariable("BROWSER", Nothing)
+            IO.Directory.Delete(dir, True)
+        End Try
     End Sub
 
 End Class
