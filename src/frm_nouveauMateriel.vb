@@ -35,7 +35,8 @@ Public Class frm_nouveauMateriel
     Private Sub AjouterMateriel()
         Dim User_reader As Oracle.DataAccess.Client.OracleDataReader
         Dim strSQL As String
-        strSQL = "INSERT INTO vw_stockMod VALUES ('','" & cbbType.Text.ToLower() & "','" & tbMarque.Text.Replace("'", "''") & "'," & tbTaille.Text & ",0)"
+        ' Str writes the size with a decimal point, as SQL reads it, whatever the culture's separator.
+        strSQL = "INSERT INTO vw_stockMod VALUES ('','" & cbbType.Text.ToLower() & "','" & tbMarque.Text.Replace("'", "''") & "'," & Str(CDbl(tbTaille.Text)) & ",0)"
         do_sql(strSQL, User_reader)
     End Sub
 
