@@ -5,8 +5,8 @@ Imports Oracle.DataAccess.Client
 ''' </summary>
 Public Class frm_nouveauClient
 
-    ' onChange des trois tb 
-    Private Sub tbNom_TextChanged(sender As Object, e As EventArgs) Handles tbNom.TextChanged
+    ' onChange des cinq tb 
+    Private Sub tbNom_TextChanged(sender As Object, e As EventArgs) Handles tbNom.TextChanged, tbAdresse.TextChanged, tbMail.TextChanged
         ' Each change reruns the whole validation, not just this box.
         GererBtnEnregistrer()
     End Sub

@@ -74,6 +74,11 @@ Public Class ClientTests
                                End Function
                    Assert.True(valid(New String("n"c, 30), New String("p"c, 30), New String("1"c, 20), New String("a"c, 50), New String("m"c, 30)))
                    Assert.True(valid("N", "P", "1", "", ""))
+                   form.tbAdresse.Text = New String("a"c, 51)
+                   Assert.False(form.btnEnregistrer.Enabled)
+                   form.tbAdresse.Text = ""
+                   form.tbMail.Text = New String("m"c, 31)
+                   Assert.False(form.btnEnregistrer.Enabled)
                    Assert.False(valid("", "P", "1", "", ""))
                    Assert.False(valid(New String("n"c, 31), "P", "1", "", ""))
                    Assert.False(valid("N", "", "1", "", ""))
