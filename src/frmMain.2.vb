@@ -155,6 +155,7 @@ Partial Public Class frmMain
         ' The search runs on every text change, including when the placeholder is written back by
         ' code.
         RechercheClient()
+        GererBtnSupprimerClient()
     End Sub
 
     Private Sub btnNouveauClient_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNouveauClient.Click

@@ -542,7 +542,7 @@ Partial Public Class frmMain
     ''' Permet de gérér l'état du bouton pour supprimer un client
     ''' </summary>
     Private Sub GererBtnSupprimerClient()
-        btnSupprimerClient.Enabled = dgvListeClient.Rows.Count <> 0
+        btnSupprimerClient.Enabled = dgvListeClient.Rows.GetFirstRow(DataGridViewElementStates.Visible) <> -1
     End Sub
 
 #End Region

@@ -146,6 +146,7 @@ Public Class frm_nouvelleLocation
             ' runs after it and reloads the list, so every client is shown again.
             tbRecherche.Text = "Recherche"
             AfficherListeClient()
+            GererBtnLouer()
             SelectAllTbRecherche()
         End If
     End Sub
@@ -155,6 +156,7 @@ Public Class frm_nouvelleLocation
     ''' </summary>
     Private Sub tbRecherche_TextChanged(sender As System.Object, e As System.EventArgs) Handles tbRecherche.TextChanged
         RechercheClient()
+        GererBtnLouer()
     End Sub
 
     ''' <summary>
@@ -535,8 +537,8 @@ Public Class frm_nouvelleLocation
     ''' Activer/désactiver le bouton louer
     ''' </summary>
     Private Sub GererBtnLouer()
-        ' Checks only that the client list has rows, not which rows the search leaves visible.
-        btnLouer.Enabled = (dgvMatLouer.Rows.Count <> 0) And Not (dgvClient.Rows.Count = 0)
+        ' The search hides clients, so the button needs a visible client, not just any row.
+        btnLouer.Enabled = (dgvMatLouer.Rows.Count <> 0) And Not (FirstSelectedVisible(dgvClient) = -1)
     End Sub
 
     ''' <summary>

@@ -20,6 +20,8 @@ Public Class ClientTests
                    Assert.Equal("Jean", main.tbPrenomClient.Text)
                    Assert.Equal("0791234567", main.tbTelephoneClient.Text)
                    Assert.Equal({"Naish"}, Ui.Column(main.dgvMatLocaClient, 2))
+                   main.tbRecherche.Text = "xyz"
+                   Assert.False(main.btnSupprimerClient.Enabled)
                    main.tbRecherche.Focus()
                    main.tbRecherche.Text = ""
                    main.dgvListeClient.Focus()

@@ -70,6 +70,13 @@ Public Class LocationTests
                    form.btnAjouterPad.PerformClick()
                    Assert.Equal({"Fanatic", "Gaastra", "Naish"}, Ui.Column(form.dgvMatLouer, 2))
                    Assert.Equal({"1", "1", Nothing}, Ui.Column(form.dgvMatLouer, 4))
+                   form.tbRecherche.Text = "xyz"
+                   Assert.False(form.btnLouer.Enabled)
+                   form.tbRecherche.Text = ""
+                   form.tbRecherche.Focus()
+                   form.dgvClient.Focus()
+                   Assert.True(form.btnLouer.Enabled)
+                   form.tbRecherche.Text = "DUP"
                    Ui.Answer(DialogResult.OK)
                    form.btnLouer.PerformClick()
                    Assert.Equal({"La location a été enregistrée."}, Ui.Messages)
