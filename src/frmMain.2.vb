@@ -212,11 +212,8 @@ Partial Public Class frmMain
 
     Private Sub dgvListeMateriel_SelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgvListeMateriel.SelectionChanged
         AfficherDetailMat()
-        ' These buttons are enabled for any selection change, including an empty selection. They
-        ' are set after AfficherDetailMat, so they override any state set while the details were
-        ' being loaded.
-        btnSupprimerMat.Enabled = True
-        btnModifierMat.Enabled = True
+        GererBtnSupprimerMat()
+        GererBtnModifierMat()
     End Sub
 
     Private Sub tbMarqueMat_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbMarqueMat.TextChanged
