@@ -73,6 +73,7 @@ Public Class frm_nouveauClient
 
         ' Execute le sql
         do_sql(sql, reader)
+        reader.Close()
         ' On actualise la liste des clients via le formulaire de menu principal initial (attention dev non professionel)
         frmMain.RefreshTabClient()
     End Sub
@@ -112,6 +113,7 @@ Public Class frm_nouveauClient
     Private Function ExistClient() As Boolean
         Dim reader As OracleDataReader
         Dim sql As String
+        Dim nb As Integer
 
         ' on fait un select count sur la vue vw_pers en lower prenom et nom 
         sql = "SELECT COUNT(*) FROM vw_pers WHERE lower(pers_nom) = '" & tbNom.Text.ToLower().Replace("'", "''") & "'" &
@@ -121,8 +123,10 @@ Public Class frm_nouveauClient
         do_sql(sql, reader)
         ' On lit un resultat
         reader.Read()
+        nb = reader(0)
+        reader.Close()
         ' Si il est égal à 0 alors la personne (donc le client) n'existe pas
-        If reader(0) = 0 Then
+        If nb = 0 Then
             ' COUNT(*) always returns exactly one row, so Read needs no check.
             Return False
         End If

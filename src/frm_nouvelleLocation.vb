@@ -223,6 +223,7 @@ Public Class frm_nouvelleLocation
                     dgvVoileDispo.Rows.Add(listItem)
             End Select
         End While
+        dr.Close()
 
         Select Case type.ToLower
             Case "paddle"
@@ -271,6 +272,7 @@ Public Class frm_nouvelleLocation
             Next
 
         End While
+        dr.Close()
 
         LigneCouranteVisible(dgvMat)
         'Selectionner le premier visible
@@ -303,6 +305,7 @@ Public Class frm_nouvelleLocation
             listItem(2) = dr(1)
             dgvClient.Rows.Add(listItem)
         End While
+        dr.Close()
 
         If dgvClient.Rows.Count <> 0 Then
             dgvClient.Rows.Item(0).Selected = True
@@ -462,6 +465,7 @@ Public Class frm_nouvelleLocation
             "to_date('" & Format(DateAdd("h", nudDuree.Value, dtpDebut.Value), "dd.MM.yyyy HH:mm") & "','dd.mm.yyyy hh24:mi'), " & _
             dgvClient.CurrentRow.Cells(0).Value & ", 0" & ")"
         do_sql(sql, dr)
+        dr.Close()
 
         'Récupérer le numéro de la location insérée
         sql = "SELECT pkg_location.GetLastLocaNo FROM dual"
@@ -470,6 +474,7 @@ Public Class frm_nouvelleLocation
         do_sql(sql, dr)
         dr.Read()
         noLoca = dr(0)
+        dr.Close()
 
         'inserer les materials dans la DB
         For i As Integer = 0 To dgvMatLouer.Rows.Count - 1
@@ -479,6 +484,7 @@ Public Class frm_nouvelleLocation
                     "VALUES (" & noLoca.ToString & ", " & _
                     dgvMatLouer.Rows(i).Cells(0).Value.ToString & ")"
                 do_sql(sql, dr)
+                dr.Close()
 
             ElseIf dgvMatLouer.Rows(i).Cells(1).Value.ToString.ToLower = "planche" _
                 Or dgvMatLouer.Rows(i).Cells(1).Value.ToString.ToLower = "voile" Then
@@ -498,6 +504,7 @@ Public Class frm_nouvelleLocation
                             dgvMatLouer.Rows(i).Cells(0).Value.ToString & ", " & _
                             dgvMatLouer.Rows(r).Cells(0).Value.ToString & ")"
                         do_sql(sql, dr)
+                        dr.Close()
                     End If
                 Next
             ElseIf dgvMatLouer.Rows(i).Cells(1).Value.ToString.ToLower = "ok" Then

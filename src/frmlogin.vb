@@ -56,12 +56,15 @@ Public Class frmlogin
     Private Function isAdmin() As Boolean
         Dim dr As OracleDataReader
         Dim sql As String
+        Dim admin As Integer
 
         sql = "SELECT pers_isAdmin from vw_persMod WHERE pers_no = " + persNo.ToString()
         do_sql(sql, dr)
         dr.Read()
+        admin = dr(0)
+        dr.Close()
 
-        If dr(0) = 1 Then
+        If admin = 1 Then
             Return True
         Else
             Return False
@@ -71,13 +74,16 @@ Public Class frmlogin
     Private Function ExistPers(nom As String, prenom As String) As Boolean
         Dim dr As OracleDataReader
         Dim sql As String
+        Dim nb As Integer
 
         sql = "SELECT count(*) FROM vw_pers WHERE lower(pers_nom) = '" + nom.Replace("'", "''") + "' AND lower(pers_prenom) = '" + prenom.Replace("'", "''") + "'"
 
         do_sql(sql, dr)
         dr.Read()
+        nb = dr(0)
+        dr.Close()
 
-        If dr(0) <> 1 Then
+        If nb <> 1 Then
             Return False
         Else
             Return True
@@ -100,8 +106,10 @@ Public Class frmlogin
 
                 do_sql(sql, dr)
                 dr.Read()
+                i = dr(0)
+                dr.Close()
 
-                Return dr(0)
+                Return i
             End If
         End If
 
@@ -111,18 +119,22 @@ Public Class frmlogin
     Private Function CheckPwd() As Boolean
         Dim dr As OracleDataReader
         Dim sql As String
+        Dim nb As Integer
 
         sql = "SELECT count(*) from vw_pwd WHERE pwd_pers_no = " + persNo.ToString
         do_sql(sql, dr)
         dr.Read()
+        nb = dr(0)
+        dr.Close()
 
-        If Not (dr(0) = 0) Then
+        If Not (nb = 0) Then
             sql = "SELECT pwd_md5 from vw_pwd WHERE pwd_pers_no = " + persNo.ToString
 
             do_sql(sql, dr)
             dr.Read()
 
             Dim pass As String = dr(0).ToString()
+            dr.Close()
             Dim Hash As New Md5Hash()
 
             If pass.CompareTo(Hash.Md5FromString(mtb_pwd.Text)) = 0 Then

@@ -78,6 +78,13 @@ Public Class OracleDataReader
         Return index < rows.Count
     End Function
 
+    ''' <summary>
+    ''' Releases the result; the reader reads nothing after it.
+    ''' </summary>
+    Public Sub Close()
+        rows.Clear()
+    End Sub
+
     Default Public ReadOnly Property Item(ByVal i As Integer) As Object
         Get
             Return rows(index)(i)
