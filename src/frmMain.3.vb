@@ -17,7 +17,7 @@ Partial Public Class frmMain
 
         dgvListeLoca.Focus() 'Mettre le focus sur le datagridview
 
-        sql = "SELECT " & "loca_no" & ", " & "pers_prenom" & ", " & "loca_heureDebut" & ", " & "loca_heureFin" & ", " & "pers_no" & ", " & "pers_nom" & ", " & "pers_tel" & ", " & "pers_adresse" & ", " & "pers_mail" & " FROM vw_locaClient WHERE loca_isArchive = 0 ORDER BY loca_heureFin"
+        sql = "SELECT loca_no, pers_prenom, loca_heureDebut, loca_heureFin, pers_no, pers_nom, pers_tel, pers_adresse, pers_mail FROM vw_locaClient WHERE loca_isArchive = 0 ORDER BY loca_heureFin"
         do_sql(sql, reader)
 
         dgvListeLoca.Rows.Clear() 'Vider le DataGridView
@@ -121,7 +121,7 @@ Partial Public Class frmMain
 
             dgvMatLoca.Focus() 'Mettre le focus sur le datagridview
 
-            sql = "SELECT " & "stock_no" & ", " & "stock_type" & ", " & "stock_marque" & ", " & "stock_taille" & " FROM vw_matLoca WHERE loca_no = " & dgvListeLoca.CurrentRow.Cells(0).Value & " ORDER BY stock_type"
+            sql = "SELECT stock_no, stock_type, stock_marque, stock_taille FROM vw_matLoca WHERE loca_no = " & dgvListeLoca.CurrentRow.Cells(0).Value & " ORDER BY stock_type"
             do_sql(sql, reader)
 
             dgvMatLoca.Rows.Clear() 'Vider le DataGridView
@@ -299,7 +299,7 @@ Partial Public Class frmMain
 
         dgvListeClient.Focus() 'Mettre le focus sur le datagridview
 
-        sql = "SELECT " & "pers_no" & ", " & "pers_nom" & ", " & "pers_prenom" & ", " & "pers_tel" & ", " & "pers_adresse" & ", " & "pers_mail" & ", " & "pers_isAdmin" & " FROM vw_persMod WHERE pers_isArchive = 0 ORDER BY pers_nom, pers_prenom"
+        sql = "SELECT pers_no, pers_nom, pers_prenom, pers_tel, pers_adresse, pers_mail, pers_isAdmin FROM vw_persMod WHERE pers_isArchive = 0 ORDER BY pers_nom, pers_prenom"
         do_sql(sql, reader)
 
         dgvListeClient.Rows.Clear() 'Vider le DataGridView
@@ -355,7 +355,7 @@ Partial Public Class frmMain
 
             dgvMatLocaClient.Focus() 'Mettre le focus sur le datagridview
 
-            sql = "SELECT " & "stock_no" & ", " & "stock_type" & ", " & "stock_marque" & ", " & "stock_taille" & " FROM vw_matClient WHERE loca_pers_no = " & tbNoClientClient.Text
+            sql = "SELECT stock_no, stock_type, stock_marque, stock_taille FROM vw_matClient WHERE loca_pers_no = " & tbNoClientClient.Text
             do_sql(sql, reader)
 
             dgvMatLocaClient.Rows.Clear() 'Vider le DataGridView
@@ -571,7 +571,7 @@ Partial Public Class frmMain
 
         dgvListeMateriel.Focus() 'Mettre le focus sur le datagridview
 
-        sql = "SELECT " & "stock_no" & ", " & "stock_type" & ", " & "stock_marque" & ", " & "stock_taille" & " FROM vw_stock"
+        sql = "SELECT stock_no, stock_type, stock_marque, stock_taille FROM vw_stock"
         do_sql(sql, reader)
 
         dgvListeMateriel.Rows.Clear() 'Vider le DataGridView
