@@ -250,7 +250,7 @@ Partial Public Class frmMain
 
         prix *= nbHeures
 
-        MsgBox("Le montant total pour cette location est : " & FormatNumber(Math.Round(prix, 2), 2).ToString() & " CHF", MsgBoxStyle.Information)
+        MsgBox("Le montant total pour cette location est : " & FormatNumber(Math.Round(prix, 2), 2) & " CHF", MsgBoxStyle.Information)
     End Sub
 
 
