@@ -18,13 +18,13 @@ Partial Public Class frmMain
         sqlRequest = "SELECT count(stock_no) FROM vw_stockLoca WHERE stock_type = 'paddle' AND loca_isArchive = 0 AND loca_heureDebut < SYSDATE"
         do_sql(sqlRequest, reader)
         reader.Read()
-        Dim stocksLoua As Integer = reader(0)
+        Dim stocksLoues As Integer = reader(0)
         'Nb paddles total
         sqlRequest = "SELECT count(stock_no) FROM vw_stock WHERE stock_type = 'paddle'"
         do_sql(sqlRequest, reader)
         reader.Read()
         Dim stocksTotaux As Integer = reader(0)
-        Dim stocksDispos As Integer = stocksTotaux - stocksLoua
+        Dim stocksDispos As Integer = stocksTotaux - stocksLoues
         Dim pourcentageDispo As Double
         If stocksTotaux = 0 Then
             pourcentageDispo = 0
@@ -38,24 +38,24 @@ Partial Public Class frmMain
         sqlRequest = "SELECT count(stock_no) FROM vw_stockLoca WHERE stock_type = 'planche' AND loca_isArchive = 0 AND loca_heureDebut < SYSDATE"
         do_sql(sqlRequest, reader)
         reader.Read()
-        Dim stocksLouaP As Integer = reader(0)
+        Dim stocksLouesP As Integer = reader(0)
         'Nb planches total
         sqlRequest = "SELECT count(stock_no) FROM vw_stock WHERE stock_type = 'planche'"
         do_sql(sqlRequest, reader)
         reader.Read()
         Dim stocksTotauxP As Integer = reader(0)
-        Dim stocksDisposP As Integer = stocksTotauxP - stocksLouaP
+        Dim stocksDisposP As Integer = stocksTotauxP - stocksLouesP
         'Nb voiles louées
         sqlRequest = "SELECT count(stock_no) FROM vw_stockLoca WHERE stock_type = 'voile' AND loca_isArchive = 0 AND loca_heureDebut < SYSDATE"
         do_sql(sqlRequest, reader)
         reader.Read()
-        Dim stocksLouaV As Integer = reader(0)
+        Dim stocksLouesV As Integer = reader(0)
         'Nb voiles total
         sqlRequest = "SELECT count(stock_no) FROM vw_stock WHERE stock_type = 'voile'"
         do_sql(sqlRequest, reader)
         reader.Read()
         Dim stocksTotauxV As Integer = reader(0)
-        Dim stocksDisposV As Integer = stocksTotauxV - stocksLouaV
+        Dim stocksDisposV As Integer = stocksTotauxV - stocksLouesV
         'Calcul nb PV disponibles
         Dim stocksDispoPV, stocksTotauxPV As Integer
         If stocksDisposP > stocksDisposV Then
